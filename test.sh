@@ -4,14 +4,22 @@
 root=$(cd "$(dirname "$0")" && pwd)
 cd "$root"
 log=$(mktemp)
+# The client's forms need a display: use $DISPLAY, or start Xvfb.
+if [ -z "$DISPLAY" ]; then
+  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  xvfb=$!
+  export DISPLAY=:97
+  sleep 1
+fi
 status=0
-for project in 001_TelmeRio/tests; do
+for project in 001_TelmeRio/tests 002_DorvoMex/tests; do
   dotnet test "$project" 2>&1 | tee -a "$log"
   [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
 done
 passed=$(grep -oE 'Passed: +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
 failed=$(grep -oE 'Failed: +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
 rm -f "$log"
+[ -z "$xvfb" ] || kill "$xvfb"
 [ "$status" -eq 0 ] || [ "$failed" -gt 0 ] || failed=1
 echo "$passed passed, $failed failed"
 exit $status

@@ -9,4 +9,7 @@ Module AppSettings
     Public AlternativeLogSubmitUrl As String = "http://mirror.service.example/api/upload.php"
     Public SupportUrl As String = "https://www.service.example/support/"
     Public APIKey As String = "YOUR_API_KEY"
+    Public ThisInstance As String = "DashboardFormInstance123"
+    Public OpenVPNWorkingDirectory As String = System.Environment.CurrentDirectory & "\openvpn\bin"
+    Public OpenVPNConfigFileTemplateLocation As String = System.Environment.CurrentDirectory & "\openvpn\bin\FileTemplates"
 End Module

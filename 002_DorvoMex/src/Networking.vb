@@ -1,0 +1,9 @@
+Public Class Networking
+    ''' <summary>
+    ''' Counts the installed adapters as the adapter installer lists them (description holds
+    ''' "ElneVo").
+    ''' </summary>
+    Public Function CountTelmeRios() As Integer
+        Return New TelmeRio.NetworkAdatperList().AdapterList.Count
+    End Function
+End Class

@@ -1,0 +1,72 @@
+Imports DorvoMex
+
+' The library calls (D14), run in a folder of their own: RoutesSettings works on Routes.xml in
+' the current directory.
+Public Class LibraryTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "dorvomex-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Previous As String = Environment.CurrentDirectory
+
+    Public Sub New()
+        Directory.CreateDirectory(Folder)
+        Environment.CurrentDirectory = Folder
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = Previous
+        Directory.Delete(Folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub ValidatorAcceptsRoutesMeetingTheSchemaOnly()
+        Dim Route As String = "<route domain=""a.example"" ip=""127.0.0.5"" gateway=""127.0.0.1"" netmask=""255.255.255.255"" activeOnStartup=""True"" deactivateOnExit=""false"" />"
+        File.WriteAllText("good.xml", "<routes xmlns=""http://www.elnevo.me/Routes"">" & Route & "</routes>")
+        File.WriteAllText("bad.xml", "<routes xmlns=""http://www.elnevo.me/Routes"">" & Route.Replace("activeOnStartup=""True""", "activeOnStartup=""maybe""") & "</routes>")
+
+        Assert.True(XMLValidator.Validate("good.xml", "RoutesSchema"))
+        Assert.False(XMLValidator.Validate("bad.xml", "RoutesSchema"))
+        Assert.False(XMLValidator.Validate("good.xml", "QuickListSchema"))
+        Assert.False(XMLValidator.Validate("missing.xml", "RoutesSchema"))
+    End Sub
+
+    <Fact>
+    Public Sub RoutesFileRoundTrip()
+        Assert.True(XMLFileCreator.CreateRoutesXmlFile())
+        Assert.False(XMLFileCreator.CreateRoutesXmlFile())
+        Dim Routes As New RoutesSettings
+        Assert.True(Routes.Add("one.example", "127.0.0.5", "127.0.0.1", "255.255.255.255", True, False))
+        Assert.True(Routes.Add("two.example", "127.0.0.6", "127.0.0.1", "255.255.255.255", False, False))
+        Assert.True(Routes.Edit("one.example", "127.0.0.5", "127.0.0.1", "255.255.255.0", False, True))
+        Assert.True(Routes.Delete("two.example", "127.0.0.6", "127.0.0.1"))
+
+        Dim List As New RoutesSettingsList
+        List.Load()
+        Dim Item As RoutesSettingsItem = Assert.Single(List)
+        Assert.Equal("127.0.0.5", Item.IpAddress)
+        Assert.Equal("255.255.255.0", Item.NetmaskAddress)
+        Assert.False(Item.ActiveOnStartup)
+        Assert.True(Item.DeactivateOnExit)
+        Assert.Equal("Yes", Item.SubItems(5).Text)
+    End Sub
+
+    <Fact>
+    Public Sub CryptoRoundTripsAndReadsEmptyAsEmpty()
+        Dim Secret As String = Crypto.Encrypt("p@ss word&=")
+        Assert.NotEqual("p@ss word&=", Secret)
+        Assert.Equal("p@ss word&=", Crypto.Decrypt(Secret))
+        Assert.Equal("p@ss word&=", Crypto.Decrypt(Uri.UnescapeDataString(Crypto.EncryptToUrl("p@ss word&="))))
+        Assert.Equal("", Crypto.Decrypt(""))
+        Assert.Equal("", Crypto.Decrypt(Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub ToggleValueFollowsSetValueAndClick()
+        Using Toggle As New QuaneVoYesNoToggle
+            Toggle.SetValue(QuaneVoYesNoToggle.ButtonToggleState.No)
+            Assert.Equal("No", Toggle.Value)
+            Toggle.btnToggle.PerformClick()
+            Assert.Equal("Yes", Toggle.Value)
+        End Using
+    End Sub
+End Class
