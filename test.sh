@@ -12,10 +12,13 @@ if [ -z "$DISPLAY" ]; then
   sleep 1
 fi
 status=0
-for project in 001_TelmeRio/tests 002_DorvoMex/tests; do
-  dotnet test "$project" 2>&1 | tee -a "$log"
-  [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
-done
+dotnet test 001_TelmeRio/tests 2>&1 | tee -a "$log"
+[ "${PIPESTATUS[0]}" -eq 0 ] || status=1
+# The client's tests run as the client does: through its start, in the namespace, beside the
+# stand-ins (built first: the namespace has no network for a restore).
+dotnet build -v q -nologo 002_DorvoMex/tests >/dev/null || status=1
+bash 002_DorvoMex/start.sh dotnet test --no-build "$root/002_DorvoMex/tests" 2>&1 | tee -a "$log"
+[ "${PIPESTATUS[0]}" -eq 0 ] || status=1
 passed=$(grep -oE 'Passed: +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
 failed=$(grep -oE 'Failed: +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
 rm -f "$log"

@@ -18,8 +18,8 @@ Public Class frmSubmitLog
     ''' </summary>
     Public Function SubmitLog() As Boolean
         Dim Log As New System.Text.StringBuilder
-        For Each Line As Object In frmDashboard.lstConsole.Items
-            Log.AppendLine(Line.ToString)
+        For Index As Integer = 0 To frmDashboard.lstConsole.Items.Count - 1
+            Log.AppendLine(frmDashboard.lstConsole.Items(Index).ToString)
         Next
         Dim Values As New NameValueCollection
         Values.Add("938c8374", My.Settings.Username)
