@@ -32,6 +32,7 @@ if [ -z "$DISPLAY" ]; then
   sleep 1
 fi
 export http_proxy=http://127.0.0.1:$port/ MONO_IOMAP=all DORVOMEX_RUN=$run ELNEVO_UPLOADS=$root/run/uploads
+export PATH=$root/stubs/route:$PATH
 cd "$run"
 status=0
 [ $# -gt 0 ] || set -- mono DorvoMex.exe

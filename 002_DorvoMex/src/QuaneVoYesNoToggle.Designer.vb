@@ -22,29 +22,30 @@ Partial Class QuaneVoYesNoToggle
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.btnToggle = New System.Windows.Forms.Button()
+        Me.lblToggle = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
-        'btnToggle
+        'lblToggle
         '
-        Me.btnToggle.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.btnToggle.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.btnToggle.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnToggle.Font = New System.Drawing.Font("Trebuchet MS", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnToggle.Location = New System.Drawing.Point(0, 0)
-        Me.btnToggle.Name = "btnToggle"
-        Me.btnToggle.Size = New System.Drawing.Size(66, 19)
-        Me.btnToggle.TabIndex = 0
-        Me.btnToggle.Text = "Yes"
+        Me.lblToggle.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblToggle.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblToggle.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblToggle.Font = New System.Drawing.Font("Trebuchet MS", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblToggle.Location = New System.Drawing.Point(0, 0)
+        Me.lblToggle.Name = "lblToggle"
+        Me.lblToggle.Size = New System.Drawing.Size(66, 19)
+        Me.lblToggle.TabIndex = 0
+        Me.lblToggle.Text = "Yes"
+        Me.lblToggle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'QuaneVoYesNoToggle
         '
-        Me.Controls.Add(Me.btnToggle)
+        Me.Controls.Add(Me.lblToggle)
         Me.Name = "QuaneVoYesNoToggle"
         Me.Size = New System.Drawing.Size(66, 19)
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnToggle As System.Windows.Forms.Button
+    Friend WithEvents lblToggle As System.Windows.Forms.Label
 
 End Class

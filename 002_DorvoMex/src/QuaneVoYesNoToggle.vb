@@ -14,7 +14,7 @@ Public Class QuaneVoYesNoToggle
         End Get
         Set(ByVal value As ButtonToggleState)
             _ToggleState = value
-            btnToggle.Text = value.ToString
+            lblToggle.Text = value.ToString
         End Set
     End Property
 
@@ -31,7 +31,7 @@ Public Class QuaneVoYesNoToggle
         ToggleState = State
     End Sub
 
-    Private Sub btnToggle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnToggle.Click
+    Private Sub lblToggle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblToggle.Click
         If ToggleState = ButtonToggleState.Yes Then
             SetValue(ButtonToggleState.No)
         Else

@@ -513,6 +513,7 @@ Partial Class frmSetupWizard
         Me.Controls.Add(Me.pnlStep3)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.KeyPreview = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmSetupWizard"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

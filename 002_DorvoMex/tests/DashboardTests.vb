@@ -97,7 +97,7 @@ Public Class DashboardTests
             Again.Show()
             Assert.Equal("No", Again.tglNotifyExpiry.Value)
             Assert.Equal("Yes", Again.tglNotifyConnection.Value)
-            Click(Again.tglNotifyExpiry.btnToggle)
+            Click(Again.tglNotifyExpiry.lblToggle)
             Click(Again.btnSaveAndClose)
         End Using
         Assert.True(CBool(New Settings().NofityExpiry))

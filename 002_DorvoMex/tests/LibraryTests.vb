@@ -65,7 +65,7 @@ Public Class LibraryTests
         Using Toggle As New QuaneVoYesNoToggle
             Toggle.SetValue(QuaneVoYesNoToggle.ButtonToggleState.No)
             Assert.Equal("No", Toggle.Value)
-            Toggle.btnToggle.PerformClick()
+            Click(Toggle.lblToggle)
             Assert.Equal("Yes", Toggle.Value)
         End Using
     End Sub

@@ -7,6 +7,9 @@ Imports System.Windows.Forms
 Public Module Ui
     Public Sub EnterRunFolder()
         Environment.CurrentDirectory = Environment.GetEnvironmentVariable("DORVOMEX_RUN")
+        ' The program reads SettingsVersion before anything saves My.Settings; under Mono a string
+        ' setting that was never read is saved empty.
+        Dim Version As String = DorvoMex.My.MySettings.Default.SettingsVersion
     End Sub
 
     Public Sub Click(ByVal Target As Control)
@@ -27,15 +30,20 @@ Public Module Ui
         Return Condition()
     End Function
 
-    ' Runs Action and closes the first form of type T that it opens (a modal dialog), returning it.
-    Public Function CloseDialog(Of T As Form)(ByVal Action As Action) As T
+    ' Runs Action and closes the first form of type T that it opens (a modal dialog), or hands it
+    ' to Use, and returns it.
+    Public Function CloseDialog(Of T As Form)(ByVal Action As Action, Optional ByVal Use As Action(Of T) = Nothing) As T
         Dim Seen As T = Nothing
         Using Watch As New System.Windows.Forms.Timer With {.Interval = 300}
             AddHandler Watch.Tick, Sub()
                                        Dim Open As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
                                        If Open IsNot Nothing AndAlso Seen Is Nothing Then
                                            Seen = Open
-                                           Open.Close()
+                                           If Use Is Nothing Then
+                                               Open.Close()
+                                           Else
+                                               Use(Open)
+                                           End If
                                        End If
                                    End Sub
             Watch.Start()
