@@ -19,7 +19,7 @@ done
 . "$root/stubs/netns.sh"
 ip -n "$NETNS" -o link show | grep -q ElneVo || bash "$root/001_TelmeRio/start.sh" /silent /install >&2
 if ! ip netns exec "$NETNS" bash -c "exec 3<>/dev/tcp/127.0.0.1/$port" 2>/dev/null; then
-  ip netns exec "$NETNS" setsid python3 "$root/stubs/webapi/webapi.py" "$port" "$root/run/uploads" >/dev/null 2>&1 < /dev/null &
+  ip netns exec "$NETNS" setsid python3 "$root/stubs/webapi/webapi.py" "$port" "${TMPDIR:-/tmp}/elnevo-uploads" >/dev/null 2>&1 < /dev/null &
   for _ in 1 2 3 4 5 6 7 8 9 10; do
     sleep 0.5
     ! ip netns exec "$NETNS" bash -c "exec 3<>/dev/tcp/127.0.0.1/$port" 2>/dev/null || break
@@ -31,7 +31,7 @@ if [ -z "$DISPLAY" ]; then
   export DISPLAY=:98
   sleep 1
 fi
-export http_proxy=http://127.0.0.1:$port/ MONO_IOMAP=all DORVOMEX_RUN=$run ELNEVO_UPLOADS=$root/run/uploads
+export http_proxy=http://127.0.0.1:$port/ MONO_IOMAP=all DORVOMEX_RUN=$run ELNEVO_UPLOADS=${TMPDIR:-/tmp}/elnevo-uploads
 export PATH=$root/stubs/route:$PATH
 cd "$run"
 status=0

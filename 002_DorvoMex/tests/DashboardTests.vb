@@ -51,8 +51,7 @@ Public Class DashboardTests
     Public Sub ConnectReachesConnectedThenDisconnects()
         Connect("United States")
 
-        Assert.True(WaitFor(Function() Label("lblCountry") = "United States"))
-        Assert.Equal("127.0.0.2:1194", Label("lblExternalIP"))
+        Assert.True(WaitFor(Function() Label("lblExternalIP") = "127.0.0.2:1194" AndAlso Label("lblCountry") = "United States"))
         Assert.Equal("10.8.0.6", Label("lblInternalIP"))
         Assert.Equal("Disconnect", Dashboard.btnConnection.Text)
 
