@@ -32,7 +32,7 @@ if [ -z "$DISPLAY" ]; then
   sleep 1
 fi
 export http_proxy=http://127.0.0.1:$port/ MONO_IOMAP=all DORVOMEX_RUN=$run ELNEVO_UPLOADS=${TMPDIR:-/tmp}/elnevo-uploads
-export PATH=$root/stubs/route:$PATH
+export PATH=$root/stubs/route:$PATH FONTCONFIG_FILE=$root/stubs/fonts.conf
 cd "$run"
 status=0
 [ $# -gt 0 ] || set -- mono DorvoMex.exe
