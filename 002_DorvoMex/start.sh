@@ -8,6 +8,8 @@ set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 run=${DORVOMEX_RUN:-$root/run/dorvomex}
 port=${ELNEVO_API_PORT:-8085}
+uploads=${TMPDIR:-/tmp}/elnevo-uploads
+api_up() { ip netns exec "$NETNS" bash -c "exec 3<>/dev/tcp/127.0.0.1/$port" 2>/dev/null; }
 dotnet build -c Release -v q -nologo -clp:ErrorsOnly "$root/002_DorvoMex/src/DorvoMex.vbproj" >&2
 mkdir -p "$run/openvpn/bin" "$run/openvpn/config"
 cp -r "$root/002_DorvoMex/src/bin/Release/net48/." "$run/"
@@ -18,11 +20,11 @@ for icon in "$run"/icons/*; do
 done
 . "$root/stubs/netns.sh"
 ip -n "$NETNS" -o link show | grep -q ElneVo || bash "$root/001_TelmeRio/start.sh" /silent /install >&2
-if ! ip netns exec "$NETNS" bash -c "exec 3<>/dev/tcp/127.0.0.1/$port" 2>/dev/null; then
-  ip netns exec "$NETNS" setsid python3 "$root/stubs/webapi/webapi.py" "$port" "${TMPDIR:-/tmp}/elnevo-uploads" >/dev/null 2>&1 < /dev/null &
+if ! api_up; then
+  ip netns exec "$NETNS" setsid python3 "$root/stubs/webapi/webapi.py" "$port" "$uploads" >/dev/null 2>&1 < /dev/null &
   for _ in 1 2 3 4 5 6 7 8 9 10; do
     sleep 0.5
-    ! ip netns exec "$NETNS" bash -c "exec 3<>/dev/tcp/127.0.0.1/$port" 2>/dev/null || break
+    ! api_up || break
   done
 fi
 if [ -z "$DISPLAY" ]; then
@@ -31,7 +33,7 @@ if [ -z "$DISPLAY" ]; then
   export DISPLAY=:98
   sleep 1
 fi
-export http_proxy=http://127.0.0.1:$port/ MONO_IOMAP=all DORVOMEX_RUN=$run ELNEVO_UPLOADS=${TMPDIR:-/tmp}/elnevo-uploads
+export http_proxy=http://127.0.0.1:$port/ MONO_IOMAP=all DORVOMEX_RUN=$run ELNEVO_UPLOADS=$uploads
 export PATH=$root/stubs/route:$PATH FONTCONFIG_FILE=$root/stubs/fonts.conf
 cd "$run"
 status=0
