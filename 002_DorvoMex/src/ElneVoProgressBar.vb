@@ -8,7 +8,7 @@ Public Class ElneVoProgressBar
             Return _Value
         End Get
         Set(ByVal value As Integer)
-            _Value = Math.Max(0, Math.Min(100, value))
+            _Value = value
             Invalidate()
         End Set
     End Property

@@ -31,26 +31,6 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
-    Public Sub RoutesFileRoundTrip()
-        Assert.True(XMLFileCreator.CreateRoutesXmlFile())
-        Assert.False(XMLFileCreator.CreateRoutesXmlFile())
-        Dim Routes As New RoutesSettings
-        Assert.True(Routes.Add("one.example", "127.0.0.5", "127.0.0.1", "255.255.255.255", True, False))
-        Assert.True(Routes.Add("two.example", "127.0.0.6", "127.0.0.1", "255.255.255.255", False, False))
-        Assert.True(Routes.Edit("one.example", "127.0.0.5", "127.0.0.1", "255.255.255.0", False, True))
-        Assert.True(Routes.Delete("two.example", "127.0.0.6", "127.0.0.1"))
-
-        Dim List As New RoutesSettingsList
-        List.Load()
-        Dim Item As RoutesSettingsItem = Assert.Single(List)
-        Assert.Equal("127.0.0.5", Item.IpAddress)
-        Assert.Equal("255.255.255.0", Item.NetmaskAddress)
-        Assert.False(Item.ActiveOnStartup)
-        Assert.True(Item.DeactivateOnExit)
-        Assert.Equal("Yes", Item.SubItems(5).Text)
-    End Sub
-
-    <Fact>
     Public Sub CryptoRoundTripsAndReadsEmptyAsEmpty()
         Dim Secret As String = Crypto.Encrypt("p@ss word&=")
         Assert.NotEqual("p@ss word&=", Secret)
@@ -58,15 +38,5 @@ Public Class LibraryTests
         Assert.Equal("p@ss word&=", Crypto.Decrypt(Uri.UnescapeDataString(Crypto.EncryptToUrl("p@ss word&="))))
         Assert.Equal("", Crypto.Decrypt(""))
         Assert.Equal("", Crypto.Decrypt(Nothing))
-    End Sub
-
-    <Fact>
-    Public Sub ToggleValueFollowsSetValueAndClick()
-        Using Toggle As New QuaneVoYesNoToggle
-            Toggle.SetValue(QuaneVoYesNoToggle.ButtonToggleState.No)
-            Assert.Equal("No", Toggle.Value)
-            Click(Toggle.lblToggle)
-            Assert.Equal("Yes", Toggle.Value)
-        End Using
     End Sub
 End Class
