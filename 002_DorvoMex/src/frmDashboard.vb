@@ -99,6 +99,7 @@ Public Class frmDashboard
         If Me.Settings.Setup = False Or Me.Settings.DateSetup = Nothing Or Me.Settings.Username = Nothing Then
             Dim frmSetupWizard As New frmSetupWizard
             frmSetupWizard.ShowDialog()
+            If Me.IsDisposed Then Exit Sub
         End If
 
         Control.CheckForIllegalCrossThreadCalls = False

@@ -77,74 +77,33 @@ Public Class RoutesTests
         Assert.True(Kept.DeactivateOnExit)
     End Sub
 
-    ' The program runs on a display of its own, where nothing of the test host takes its focus.
-    Private Const ProgramDisplay As String = ":95"
-
-    ' Types and clicks into the program's windows, as its user does.
-    Private Shared Function Xdotool(ByVal Arguments As String) As String
-        Dim Start As New ProcessStartInfo("xdotool", Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
-        Using Tool As Process = Process.Start(Start)
-            If Not Tool.WaitForExit(30000) Then
-                Tool.Kill()
-            End If
-            Dim Output As String = Tool.StandardOutput.ReadToEnd()
-            Return Output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
-        End Using
-    End Function
-
-    ' Presses a key in a window, again each second, until a window of the given name shows.
-    Private Shared Function PressUntil(ByVal Window As String, ByVal Key As String, ByVal Name As String) As String
-        Dim Found As String = Nothing
-        Assert.True(WaitFor(Function()
-                                Xdotool("windowfocus " & Window)
-                                Xdotool("key " & Key)
-                                Threading.Thread.Sleep(1000)
-                                Found = Xdotool("search --onlyvisible --name """ & Name & """")
-                                Return Found IsNot Nothing
-                            End Function, 60))
-        Return Found
-    End Function
-
     <Fact>
     Public Sub ProgramStartActivatesAndExitDeactivatesMarkedRoutes()
         XMLFileCreator.CreateRoutesXmlFile()
         Dim Routes As New RoutesSettings
         Routes.Add("startup.example", "127.0.0.7", "127.0.0.1", "255.255.255.255", True, True)
         Routes.Add("manual.example", "127.0.0.8", "127.0.0.1", "255.255.255.255", False, True)
-        Dim Start As New ProcessStartInfo("mono", "DorvoMex.exe") With {.UseShellExecute = False}
-        Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
-        Start.EnvironmentVariables("XDG_DATA_HOME") = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
-
         File.Delete("openvpn/config/alice.key")
 
-        Using Screen As Process = Process.Start("Xvfb", ProgramDisplay & " -screen 0 1280x1024x24")
-            WaitFor(Function() File.Exists("/tmp/.X11-unix/X95"))
-            Dim Program As Process = Process.Start(Start)
-            Try
-                Assert.True(WaitFor(Function() TableHolds("127.0.0.7")))
-                Assert.False(TableHolds("127.0.0.8"))
+        RunProgram(Sub(Program)
+                       Assert.True(WaitFor(Function() TableHolds("127.0.0.7")))
+                       Assert.False(TableHolds("127.0.0.8"))
 
-                ' A fresh install: the update message, then the setup wizard, then the dashboard.
-                Dim Wizard As String = PressUntil(Xdotool("search --sync --onlyvisible --name ""Update Available"""), "Return", "VPN Secure.me Client")
-                Threading.Thread.Sleep(2000)
-                Xdotool("windowfocus --sync " & Wizard)
-                Xdotool("type --delay 20 alice")
-                Xdotool("key Tab")
-                Xdotool("type --delay 20 alice-secret")
-                Xdotool("key Return")
-                Assert.True(WaitFor(Function() File.Exists("openvpn/config/alice.key"), 30))
-                Dim Dashboard As String = PressUntil(Wizard, "Return", "ElneVo.me Client")
-                Assert.True(TableHolds("127.0.0.7"))
+                       ' A fresh install: the update message, then the setup wizard, then the dashboard.
+                       Dim Wizard As String = PressUntil(Xdotool("search --sync --onlyvisible --name ""Update Available"""), "Return", "VPN Secure.me Client")
+                       Threading.Thread.Sleep(2000)
+                       Xdotool("windowfocus --sync " & Wizard)
+                       Xdotool("type --delay 20 alice")
+                       Xdotool("key Tab")
+                       Xdotool("type --delay 20 alice-secret")
+                       Xdotool("key Return")
+                       Assert.True(WaitFor(Function() File.Exists("openvpn/config/alice.key"), 30))
+                       Dim Dashboard As String = PressUntil(Wizard, "Return", "ElneVo.me Client")
+                       Assert.True(TableHolds("127.0.0.7"))
 
-                Xdotool("mousemove --window " & Dashboard & " 359 547 click 1")
-                Assert.True(Program.WaitForExit(20000))
-                Assert.False(TableHolds("127.0.0.7"))
-            Finally
-                If Not Program.HasExited Then Program.Kill()
-                Screen.Kill()
-                Screen.WaitForExit()
-            End Try
-        End Using
+                       Xdotool("mousemove --window " & Dashboard & " 359 547 click 1")
+                       Assert.True(Program.WaitForExit(20000))
+                       Assert.False(TableHolds("127.0.0.7"))
+                   End Sub)
     End Sub
 End Class

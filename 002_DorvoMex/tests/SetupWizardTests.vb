@@ -56,4 +56,13 @@ Public Class SetupWizardTests
             Assert.Equal("bob-key-pass", New Settings().KeyPassword)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ClosingTheWizardOnFirstStartEndsTheProgram()
+        RunProgram(Sub(Program)
+                       Dim Wizard As String = PressUntil(Xdotool("search --sync --onlyvisible --name ""Update Available"""), "Return", "VPN Secure.me Client")
+                       Xdotool("mousemove --window " & Wizard & " 548 11 click 1")
+                       Assert.True(Program.WaitForExit(10000))
+                   End Sub)
+    End Sub
 End Class

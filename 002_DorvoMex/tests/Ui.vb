@@ -51,4 +51,53 @@ Public Module Ui
         End Using
         Return Seen
     End Function
+
+    ' The program runs on a display of its own, where nothing of the test host takes its focus.
+    Public Const ProgramDisplay As String = ":95"
+
+    ' Types and clicks into the program's windows, as its user does.
+    Public Function Xdotool(ByVal Arguments As String) As String
+        Dim Start As New ProcessStartInfo("xdotool", Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
+        Using Tool As Process = Process.Start(Start)
+            If Not Tool.WaitForExit(30000) Then
+                Tool.Kill()
+            End If
+            Dim Output As String = Tool.StandardOutput.ReadToEnd()
+            Return Output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
+        End Using
+    End Function
+
+    ' Presses a key in a window, again each second, until a window of the given name shows.
+    Public Function PressUntil(ByVal Window As String, ByVal Key As String, ByVal Name As String) As String
+        Dim Found As String = Nothing
+        Assert.True(WaitFor(Function()
+                                Xdotool("windowfocus " & Window)
+                                Xdotool("key " & Key)
+                                Threading.Thread.Sleep(1000)
+                                Found = Xdotool("search --onlyvisible --name """ & Name & """")
+                                Return Found IsNot Nothing
+                            End Function, 60))
+        Return Found
+    End Function
+
+    ' Starts the program as its user does, with fresh settings, on its own display, and hands it
+    ' to Use; ends the program if it is still running after.
+    Public Sub RunProgram(ByVal Use As Action(Of Process))
+        Dim Start As New ProcessStartInfo("mono", "DorvoMex.exe") With {.UseShellExecute = False}
+        Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
+        Start.EnvironmentVariables("XDG_DATA_HOME") = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        File.Delete("/tmp/.X11-unix/X95")
+        Using Screen As Process = Process.Start("Xvfb", ProgramDisplay & " -screen 0 1280x1024x24")
+            WaitFor(Function() File.Exists("/tmp/.X11-unix/X95"))
+            Dim Program As Process = Process.Start(Start)
+            Try
+                Use(Program)
+            Finally
+                If Not Program.HasExited Then Program.Kill()
+                Screen.Kill()
+                Screen.WaitForExit()
+            End Try
+        End Using
+    End Sub
 End Module
