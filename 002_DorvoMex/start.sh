@@ -14,6 +14,7 @@ dotnet build -c Release -v q -nologo -clp:ErrorsOnly "$root/002_DorvoMex/src/Dor
 mkdir -p "$run/openvpn/bin" "$run/openvpn/config"
 cp -r "$root/002_DorvoMex/src/bin/Release/net48/." "$run/"
 cp "$root"/stubs/openvpn/*.exe "$run/openvpn/bin/"
+cp -u "$(command -v sleep)" "$run/openvpn/bin/vpndaemon"
 # Image.FromFile is not mapped by MONO_IOMAP: give the icons' Windows-style paths names of their own.
 for icon in "$run"/icons/*; do
   ln -sfn "$icon" "$run\\icons\\$(basename "$icon")"

@@ -101,4 +101,20 @@ Public Class DashboardTests
         End Using
         Assert.True(CBool(New Settings().NofityExpiry))
     End Sub
+
+    <Fact>
+    Public Sub ProgramStartEndsAnOpenVpnLeftRunning()
+        Dim Adapter As String = Path.GetFileName(Directory.GetDirectories("/sys/class/net", "ElneVo*").First())
+        Dim Files As String = Path.GetTempFileName()
+        Dim Arguments As String = String.Format("--config {0} --cert {0} --key {0} --dev-node {1} --remote 127.0.0.1 1194", Files, Adapter)
+        Using Left As Process = Process.Start(New ProcessStartInfo("openvpn/bin/vpndaemon.exe", Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Do Until Left.StandardOutput.ReadLine().EndsWith("Initialization Sequence Completed")
+            Loop
+            RunProgram(Sub(Program)
+                           Xdotool("search --sync --onlyvisible --name ""Update Available""")
+                           Assert.True(Left.WaitForExit(5000))
+                       End Sub)
+        End Using
+        File.Delete(Files)
+    End Sub
 End Class
