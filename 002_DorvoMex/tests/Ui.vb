@@ -87,6 +87,8 @@ Public Module Ui
         Dim Start As New ProcessStartInfo("mono", "DorvoMex.exe") With {.UseShellExecute = False}
         Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
         Start.EnvironmentVariables("XDG_DATA_HOME") = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        ' Kill leaves the display's lock and socket behind; the pid in the lock may be taken by then.
+        File.Delete("/tmp/.X95-lock")
         File.Delete("/tmp/.X11-unix/X95")
         Using Screen As Process = Process.Start("Xvfb", ProgramDisplay & " -screen 0 1280x1024x24")
             WaitFor(Function() File.Exists("/tmp/.X11-unix/X95"))
