@@ -4,13 +4,6 @@
 root=$(cd "$(dirname "$0")" && pwd)
 cd "$root"
 log=$(mktemp)
-# The client's forms need a display: use $DISPLAY, or start Xvfb.
-if [ -z "$DISPLAY" ]; then
-  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-  xvfb=$!
-  export DISPLAY=:97
-  sleep 1
-fi
 status=0
 dotnet test 001_TelmeRio/tests 2>&1 | tee -a "$log"
 [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
@@ -23,7 +16,6 @@ XDG_DATA_HOME=$(mktemp -d) DORVOMEX_RUN=$root/run/test-dorvomex bash 002_DorvoMe
 passed=$(grep -oE 'Passed: +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
 failed=$(grep -oE 'Failed: +[0-9]+' "$log" | awk '{s += $2} END {print s + 0}')
 rm -f "$log"
-[ -z "$xvfb" ] || kill "$xvfb"
 [ "$status" -eq 0 ] || [ "$failed" -gt 0 ] || failed=1
 echo "$passed passed, $failed failed"
 exit $status
