@@ -98,11 +98,11 @@ namespace TelmeRio
                 }
 
                 myProcess.Start();
-                // Blocks until the installer finishes; its exit code is never read, so true means
-                // only that it ran.
+                // Blocks until the installer finishes; true means that it ran and exited with 0.
                 myProcess.WaitForExit();
+                bool installed = myProcess.ExitCode == 0;
                 // Failures while releasing the process are swallowed so a finished install is
-                // still reported as done.
+                // still reported by its exit code.
                 try
                 {
                     myProcess.Close();
@@ -113,7 +113,7 @@ namespace TelmeRio
                 {
                 }
 
-                return true;
+                return installed;
             }
 
             catch (Exception ex)
@@ -126,7 +126,7 @@ namespace TelmeRio
 
         /// <summary>
         /// Runs the installer's remove command for the driver name; no inf file is needed, and the
-        /// result is true whenever the process started and exited.
+        /// result is true when the process started and exited with 0.
         /// </summary>
         public bool RemoveAll()
         {
@@ -154,6 +154,7 @@ namespace TelmeRio
 
                 myProcess.Start();
                 myProcess.WaitForExit();
+                bool removed = myProcess.ExitCode == 0;
                 try
                 {
                     myProcess.Close();
@@ -164,7 +165,7 @@ namespace TelmeRio
                 {
                 }
 
-                return true;
+                return removed;
             }
 
             catch (Exception ex)

@@ -67,11 +67,10 @@ namespace TelmeRio
             Console.WriteLine("");
 
 
-            // Exits with code 0 and no message when files are missing, so callers cannot tell this
-            // from success.
+            // Exits with code 1 and no message when files are missing.
             if (!FileChecks.CheckFiles())
             {
-                Environment.Exit(0);
+                Environment.Exit(1);
             }
 
             // The first element is the executable path; Contains matching means an argument merely

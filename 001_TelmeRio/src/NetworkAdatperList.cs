@@ -71,9 +71,16 @@ namespace TelmeRio
                         // the renamed name, so unrenamed adapters still block a second install.
                         if (currentInterface.Description.Contains("ElneVo"))
                         {
-                            // The statistics result is not used, but an exception from this call
-                            // drops this adapter and all later ones from the list.
-                            System.Net.NetworkInformation.IPv4InterfaceStatistics manStats = currentInterface.GetIPv4Statistics();
+                            // The statistics result is not used, and an exception from this call
+                            // leaves the adapter in the list.
+                            System.Net.NetworkInformation.IPv4InterfaceStatistics manStats = null;
+                            try
+                            {
+                                manStats = currentInterface.GetIPv4Statistics();
+                            }
+                            catch (Exception ex)
+                            {
+                            }
 
                             AdapterList.Add(new NetworkAdapter
                             {

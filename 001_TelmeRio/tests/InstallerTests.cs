@@ -21,7 +21,7 @@ namespace TelmeRio.Tests
             return dir;
         }
 
-        static string Run(string command, string arguments, string runFolder = null, string input = "")
+        static string Run(string command, string arguments, string runFolder = null, string input = "", int exitCode = 0)
         {
             ProcessStartInfo info = new ProcessStartInfo(command, arguments);
             info.UseShellExecute = false;
@@ -38,14 +38,14 @@ namespace TelmeRio.Tests
                 process.StandardInput.Close();
                 string output = process.StandardOutput.ReadToEnd();
                 Assert.True(process.WaitForExit(60000));
-                Assert.Equal(0, process.ExitCode);
+                Assert.Equal(exitCode, process.ExitCode);
                 return output;
             }
         }
 
-        static string Installer(string switches, string runFolder = null, string input = "")
+        static string Installer(string switches, string runFolder = null, string input = "", int exitCode = 0)
         {
-            return Run("bash", "001_TelmeRio/start.sh " + switches, runFolder, input);
+            return Run("bash", "001_TelmeRio/start.sh " + switches, runFolder, input, exitCode);
         }
 
         static string[] Adapters()
@@ -57,6 +57,11 @@ namespace TelmeRio.Tests
         public void InstallCreatesNamedAdapterOnceAndRemoveDeletesIt()
         {
             Installer("/silent /remove");
+
+            // Without the right to make adapters the driver installer fails, and so does the install.
+            string denied = Run("bash", "-c \"cd run/telmerio && MONO_IOMAP=all ip netns exec elnevo setpriv --bounding-set -net_admin mono TelmeRio.exe /silent /install\"");
+            Assert.Contains("Adapter Failed!", denied);
+            Assert.Empty(Adapters());
 
             string output = Installer("/silent /install");
             Assert.Contains("Architecture:Win64", output);
@@ -86,7 +91,7 @@ namespace TelmeRio.Tests
             File.Delete(Path.Combine(runFolder, "driver", "64", "tap0901.sys"));
             Installer("/silent /remove");
 
-            string output = Installer("/silent /install", runFolder);
+            string output = Installer("/silent /install", runFolder, "", 1);
 
             Assert.DoesNotContain("Attempting", output);
             Assert.Empty(Adapters());

@@ -19,9 +19,10 @@ case "$1" in
     count=0
     for dev in /sys/class/net/ElneVo*; do
       [ -e "$dev" ] || continue
-      ip link delete "$(basename "$dev")" && count=$((count + 1))
+      ip link delete "$(basename "$dev")" && count=$((count + 1)) || failed=1
     done
-    echo "$count device(s) were removed." ;;
+    echo "$count device(s) were removed."
+    exit ${failed:-0} ;;
   *)
     echo "usage: tapinstall install <inf> tap0901 | remove tap0901"
     exit 1 ;;
