@@ -24,6 +24,8 @@ Public Class OpenSSL
                 p.Start()
                 ' Read the output streams.
                 Dim stext As String = p.StandardOutput.ReadToEnd() & " " & p.StandardError.ReadToEnd()
+                p.WaitForExit()
+                p.Close()
                 If stext.Contains("RSA key ok") Then
                     Return True
                 Else

@@ -116,8 +116,8 @@ Public Class RoutesSettings
         If Not IPAddress.TryParse(ip, parsedAddress) OrElse Not IPAddress.TryParse(gateway, parsedAddress) Then
             Return False
         End If
-        action = String.Format("add {0} {1}",
-                               ip.ToString, gateway.ToString)
+        action = String.Format("add {0} mask {1} {2}",
+                               ip.ToString, netmask.ToString, gateway.ToString)
 
         Dim pruning As New Process
         pruning.StartInfo.Verb = "runas"
@@ -131,6 +131,7 @@ Public Class RoutesSettings
 
         pruning.WaitForExit()
         output = pruning.StandardOutput.ReadToEnd
+        pruning.Close()
         If output.Contains("OK!") Then
             Return True
         ElseIf output.Contains("The object already exists") Then
@@ -140,7 +141,7 @@ Public Class RoutesSettings
         ElseIf output.Contains("The route addition failed") Then
             Return False
         Else
-            Return True
+            Return False
         End If
     End Function
 
@@ -151,8 +152,8 @@ Public Class RoutesSettings
         If Not IPAddress.TryParse(ip, parsedAddress) Then
             Return False
         End If
-        action = String.Format("-p delete {0} mask 255.255.255.255",
-                            ip.ToString)
+        action = String.Format("-p delete {0} mask {1}",
+                            ip.ToString, netmask.ToString)
 
         Dim pruning As New Process
         pruning.StartInfo.Verb = "runas"
@@ -166,6 +167,7 @@ Public Class RoutesSettings
 
         pruning.WaitForExit()
         output = pruning.StandardOutput.ReadToEnd
+        pruning.Close()
         If output.Contains("OK!") Then
             Return True
         ElseIf output.Contains("Element not found") Then

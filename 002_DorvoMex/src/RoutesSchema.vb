@@ -7,9 +7,10 @@ Public Class RoutesSchema
 
             Dim _assembly As Assembly = Reflection.Assembly.GetExecutingAssembly
 
-            Dim _textstream As StreamReader = New StreamReader(_assembly.GetManifestResourceStream("DorvoMex.RoutesSchema.xsd"))
+            Using _textstream As StreamReader = New StreamReader(_assembly.GetManifestResourceStream("DorvoMex.RoutesSchema.xsd"))
 
-            Return _textstream.ReadToEnd
+                Return _textstream.ReadToEnd
+            End Using
         Catch ex As Exception
             Return Nothing
         End Try

@@ -7,12 +7,13 @@ Imports System.Xml.Serialization
 Imports System.Security.Principal
 
 Friend Class Startup
+    Private Shared ThisMutex As Mutex
+
     <STAThread()>
     Public Shared Sub Main()
         ' Name our Mutex.
         Dim MutexName As String = "ElneVo.0Mutex"
 
-        Dim ThisMutex As Mutex
         Try
             ' Open our Mutex.
             ThisMutex = Mutex.OpenExisting(MutexName)
@@ -61,6 +62,7 @@ Friend Class Startup
                 Else
                     Application.Exit()
                 End If
+                Exit Sub
             End If
         Catch ex As Exception
 

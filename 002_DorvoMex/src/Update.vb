@@ -27,10 +27,10 @@ Public Class Update
     Public Function RequiresUpdate() As Boolean
         Dim WebVersion As String = "False"
         Try
-            Dim httpClient As New Net.WebClient()
-            Dim VersionURL As String = AppSettings.APILocationUrl & "version.txt"
-            WebVersion = httpClient.DownloadString(VersionURL)
-            httpClient.Dispose()
+            Using httpClient As New Net.WebClient()
+                Dim VersionURL As String = AppSettings.APILocationUrl & "version.txt"
+                WebVersion = httpClient.DownloadString(VersionURL)
+            End Using
         Catch ex As WebException
             WebVersion = "False"
             Return False

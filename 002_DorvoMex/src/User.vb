@@ -355,9 +355,9 @@ Public Class User
                 Dim encryptedPassword As String = Crypto.EncryptToUrl(_password)
                 Dim response As String = "False"
                 Try
-                    Dim wClient As New WebClient
-                    response = wClient.DownloadString(AppSettings.APILocationUrl & "authenticateUser.php?938c8374=" & encryptedUsername & "&938x2387=" & encryptedPassword & "&key=" & AppSettings.APIKey)
-                    wClient.Dispose()
+                    Using wClient As New WebClient
+                        response = wClient.DownloadString(AppSettings.APILocationUrl & "authenticateUser.php?938c8374=" & encryptedUsername & "&938x2387=" & encryptedPassword & "&key=" & AppSettings.APIKey)
+                    End Using
                 Catch ex As WebException
                     response = "False"
                     Return "Proxy"

@@ -30,6 +30,7 @@ Public Class WindowsRouteTableList
                 data = Nothing
             Next
         Catch WMIEx As ManagementException
+            Throw
         End Try
     End Sub
 End Class

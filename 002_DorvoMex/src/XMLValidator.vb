@@ -25,10 +25,10 @@ Public Class XMLValidator
                     settings.ValidationType = ValidationType.Schema
                     ' With no handler on settings, this reader throws on the first schema error
                     ' while Load reads the file.
-                    Dim reader As XmlReader = XmlReader.Create(path, settings)
-
                     Dim doc As New XmlDocument
-                    doc.Load(reader)
+                    Using reader As XmlReader = XmlReader.Create(path, settings)
+                        doc.Load(reader)
+                    End Using
 
                     Dim veh As New ValidationEventHandler(AddressOf ValidationEventHandler)
 

@@ -192,7 +192,7 @@ Public Class frmRoutes
 
         ' Without a loaded route table the list stays empty rather than showing an active state
         ' that could not be checked.
-        If Me.RoutesSettingsList.Count > 0 AndAlso Me.WindowRouteTableLoaded Then
+        If Me.WindowRouteTableLoaded AndAlso Me.RoutesSettingsList.Count > 0 Then
 
             lstRoutes.Items.Clear()
             For Each l As RoutesSettingsItem In Me.RoutesSettingsList

@@ -32,11 +32,11 @@ Public Class frmSettings
 
                 'Get server list from API
                 Dim s As String
-                Dim client = New Net.WebClient()
-                s = client.DownloadString(AppSettings.APILocationUrl & "serverList.php?938c8374=" & DecryptedUsername & "&938x2387=" & DecryptedPassword & "&key=" & AppSettings.APIKey)
+                Using client = New Net.WebClient()
+                    s = client.DownloadString(AppSettings.APILocationUrl & "serverList.php?938c8374=" & DecryptedUsername & "&938x2387=" & DecryptedPassword & "&key=" & AppSettings.APIKey)
+                End Using
                 s = Trim(Replace(s, vbLf, ""))
                 Dim ServerLine As String() = s.Split("<"c)
-                client.Dispose()
 
                 For Each Svr As String In ServerLine
                     Svr = Svr.Replace("br/>", "")

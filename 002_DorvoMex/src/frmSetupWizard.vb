@@ -136,8 +136,11 @@ Public Class frmSetupWizard
                 Dim WC As New WebClient
 
                 ' DownloadFile blocks the UI thread until the file is written. A network error
-                ' throws rather than reaching the "Failed" branch below.
-                WC.DownloadFile(DownloadURL, DownloadDest)
+                ' leaves no file, so it reaches the "Failed" branch below.
+                Try
+                    WC.DownloadFile(DownloadURL, DownloadDest)
+                Catch ex As WebException
+                End Try
                 DebugText("File Downloading")
 
                 If File.Exists(DownloadDest) Then
@@ -293,6 +296,7 @@ Public Class frmSetupWizard
         txtPassword.Text = ""
         txtUsername.Text = ""
         txtKeyPassword.Text = ""
+        pnlKeyPasswordCheck.Show()
 
         DownloadProgressBar.Reset()
         HideAllPanels()
@@ -362,7 +366,7 @@ Public Class frmSetupWizard
                 ' A "proxy" result means the authentication server could not be reached. It gets
                 ' its own message instead of the invalid-login one.
                 If SetupUser.AuthenticateUser = "proxy" Then
-                    txtUsername.Text = SetupUser.AuthenticateUser
+                    txtUsername.Text = ""
                     txtPassword.Text = ""
                     btnSetup.Visible = True
                     WarningMessageStep1.Show()

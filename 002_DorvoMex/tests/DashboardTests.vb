@@ -117,4 +117,14 @@ Public Class DashboardTests
         End Using
         File.Delete(Files)
     End Sub
+
+    <Fact>
+    Public Sub ProgramStartWithoutAdministratorRightsEndsAfterItsMessage()
+        RunProgram(Sub(Program)
+                       Dim Message As String = Xdotool("search --sync --onlyvisible --name ""^Error$""")
+                       Assert.NotNull(Message)
+                       Xdotool("mousemove --window " & Message & " 495 156 click 1")
+                       Assert.True(Program.WaitForExit(10000))
+                   End Sub, "65534")
+    End Sub
 End Class

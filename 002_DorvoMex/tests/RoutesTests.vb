@@ -32,21 +32,21 @@ Public Class RoutesTests
             CloseDialog(Of frmRoutesAdd)(Sub() Click(Form.btnAdd),
                                          Sub(Add)
                                              Add.txtDomain.Text = "local.example"
-                                             Add.txtIp.Text = "127.0.0.9"
+                                             Add.txtIp.Text = "127.0.9.0"
                                              Add.txtGateway.Text = "127.0.0.1"
-                                             Add.txtNetmask.Text = "255.255.255.255"
+                                             Add.txtNetmask.Text = "255.255.255.0"
                                              Click(Add.btnAdd)
                                          End Sub)
             Assert.True(WaitFor(Function() Form.lstRoutes.Items.Count = 1))
             Assert.Equal("No", Active(Form, 0))
 
             Choose(Form, 0, Form.ActivateToolStripMenuItem)
-            Assert.True(TableHolds("127.0.0.9"))
+            Assert.True(TableHolds("127.0.9.0 255.255.255.0"))
             Assert.True(WaitFor(Function() Active(Form, 0) = "Yes"))
-            Assert.False(Form.RoutesSettings.Activate("127.0.0.9", "255.255.255.255", "127.0.0.1"))
+            Assert.False(Form.RoutesSettings.Activate("127.0.9.0", "255.255.255.0", "127.0.0.1"))
 
             Choose(Form, 0, Form.DeactivateToolStripMenuItem)
-            Assert.False(TableHolds("127.0.0.9"))
+            Assert.False(TableHolds("127.0.9.0"))
             Assert.True(WaitFor(Function() Active(Form, 0) = "No"))
         End Using
     End Sub

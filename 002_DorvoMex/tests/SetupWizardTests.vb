@@ -6,9 +6,10 @@ Public Class SetupWizardTests
         EnterRunFolder()
     End Sub
 
-    Friend Shared Function Login(ByVal User As String, ByVal Password As String) As frmSetupWizard
+    Friend Shared Function Login(ByVal User As String, ByVal Password As String, Optional ByVal Prepare As Action(Of frmSetupWizard) = Nothing) As frmSetupWizard
         Dim Wizard As New frmSetupWizard
         Wizard.Show()
+        If Prepare IsNot Nothing Then Prepare(Wizard)
         Wizard.txtUsername.Text = User
         Wizard.txtPassword.Text = Password
         Click(Wizard.btnSetup)
@@ -31,7 +32,7 @@ Public Class SetupWizardTests
     End Sub
 
     <Fact>
-    Public Sub InvalidLoginAndEmptyKeyAreReported()
+    Public Sub InvalidLoginEmptyKeyAndFailedDownloadAreReported()
         Using Wizard As frmSetupWizard = Login("alice", "wrong")
             Assert.True(Wizard.pnlStep1.Visible)
             Assert.Equal("Username or Password Invalid", Wizard.WarningMessageStep1.Message)
@@ -40,6 +41,17 @@ Public Class SetupWizardTests
             Assert.True(Wizard.pnlStep2.Visible)
             Assert.Equal("Empty Zip", Find(Wizard, "lblDownloadStatus").Text)
         End Using
+        ' The network goes down once the login is accepted, before the key archive comes.
+        Dim Proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Try
+            Using Wizard As frmSetupWizard = Login("alice", "alice-secret",
+                                                   Sub(Shown) AddHandler Shown.pnlStep2.VisibleChanged, Sub() Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9/"))
+                Assert.True(Wizard.pnlStep2.Visible)
+                Assert.Equal("There was a network problem downloading the file.", Wizard.WarningMessageStep2.Message)
+            End Using
+        Finally
+            Net.WebRequest.DefaultWebProxy = Proxy
+        End Try
     End Sub
 
     <Fact>

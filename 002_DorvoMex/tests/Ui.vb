@@ -81,12 +81,16 @@ Public Module Ui
         Return Found
     End Function
 
-    ' Starts the program as its user does, with fresh settings, on its own display, and hands it
-    ' to Use; ends the program if it is still running after.
-    Public Sub RunProgram(ByVal Use As Action(Of Process))
+    ' Starts the program as its user does, with fresh settings (a folder it makes), on its own
+    ' display, and hands it to Use; ends the program if it is still running after. Given a User
+    ' id, it runs as that user, without administrator rights.
+    Public Sub RunProgram(ByVal Use As Action(Of Process), Optional ByVal User As String = Nothing)
         Dim Start As New ProcessStartInfo("mono", "DorvoMex.exe") With {.UseShellExecute = False}
+        If User IsNot Nothing Then
+            Start = New ProcessStartInfo("setpriv", String.Format("--reuid={0} --regid={0} --clear-groups mono DorvoMex.exe", User)) With {.UseShellExecute = False}
+        End If
         Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
-        Start.EnvironmentVariables("XDG_DATA_HOME") = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Start.EnvironmentVariables("XDG_DATA_HOME") = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         ' Kill leaves the display's lock and socket behind; the pid in the lock may be taken by then.
         File.Delete("/tmp/.X95-lock")
         File.Delete("/tmp/.X11-unix/X95")
