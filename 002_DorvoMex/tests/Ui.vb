@@ -83,14 +83,16 @@ Public Module Ui
 
     ' Starts the program as its user does, with fresh settings (a folder it makes), on its own
     ' display, and hands it to Use; ends the program if it is still running after. Given a User
-    ' id, it runs as that user, without administrator rights, from a copy of the run folder in the
-    ' temporary folder, which that user can read wherever the project lies.
+    ' id, it runs as that user, without administrator rights, from a copy of the run folder and
+    ' the fonts' settings in the temporary folder, which that user can read wherever the project
+    ' lies.
     Public Sub RunProgram(ByVal Use As Action(Of Process), Optional ByVal User As String = Nothing)
         Dim Start As New ProcessStartInfo("mono", "DorvoMex.exe") With {.UseShellExecute = False}
         If User IsNot Nothing Then
-            Dim Copy As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-            Process.Start("cp", "-r . " & Copy).WaitForExit()
+            Dim Copy As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+            Process.Start("cp", "-r . " & Environment.GetEnvironmentVariable("FONTCONFIG_FILE") & " " & Copy).WaitForExit()
             Start = New ProcessStartInfo("setpriv", String.Format("--reuid={0} --regid={0} --clear-groups mono DorvoMex.exe", User)) With {.UseShellExecute = False, .WorkingDirectory = Copy}
+            Start.EnvironmentVariables("FONTCONFIG_FILE") = Path.Combine(Copy, "fonts.conf")
         End If
         Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
         Start.EnvironmentVariables("XDG_DATA_HOME") = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
