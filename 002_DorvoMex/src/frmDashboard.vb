@@ -275,7 +275,7 @@ Public Class frmDashboard
         ' Stripping CR and LF drops lines that were blank apart from their line ending.
         txt = txt.Trim(vbCr, vbLf)
         If txt <> "" Then
-            If lstConsole.InvokeRequired Then
+            If Me.InvokeRequired Then
                 Dim d As New LogMessageCallBack(AddressOf LogMessageShim)
                 MyBase.Invoke(d, [txt])
             Else
@@ -817,7 +817,7 @@ Public Class frmDashboard
 
     Public Sub AddItemToListbox(ByVal Control As ListBox, ByVal Text As String)
         Try
-            If Control.InvokeRequired Then
+            If Me.InvokeRequired Then
                 Dim d As New AddItemToListboxCallBack(AddressOf AddItemToListbox)
                 Me.Invoke(d, New Object() {Control, Text})
             Else

@@ -32,6 +32,13 @@ Public Class DashboardTests
         Click(Dashboard.btnConnection)
     End Sub
 
+    ' The OpenVPN process's exit reaches the dashboard once more, from another thread that waits
+    ' for the dashboard's thread; it is let through before the test ends, or it would wait for ever.
+    Private Shared Sub Settle()
+        Assert.True(WaitFor(Function() Dashboard.OpenVPNProcess.HasExited))
+        WaitFor(Function() False, 1)
+    End Sub
+
     <Fact>
     Public Sub UpdateCheckShowsNewerVersion()
         Assert.NotNull(UpdateMessage)
@@ -59,6 +66,7 @@ Public Class DashboardTests
         Assert.True(WaitFor(Function() Dashboard.btnConnection.Text = "Connect"))
         Assert.Equal("", Label("lblExternalIP"))
         Assert.True(Dashboard.lstConnections.Enabled)
+        Settle()
     End Sub
 
     <Fact>
@@ -68,6 +76,7 @@ Public Class DashboardTests
         Assert.True(WaitFor(Function() Dashboard.lstConsole.Items.Cast(Of String)().Any(Function(Line) Line.Contains("Cannot resolve host address"))))
         Assert.True(WaitFor(Function() Dashboard.lstConsole.Items.Contains("Event: Disconnected")))
         Assert.True(WaitFor(Function() Dashboard.btnConnection.Text = "Connect" AndAlso Dashboard.lstConnections.Enabled))
+        Settle()
     End Sub
 
     <Fact>
