@@ -91,7 +91,9 @@ Public Module Ui
         If User IsNot Nothing Then
             Dim Copy As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
             Process.Start("cp", "-r . " & Environment.GetEnvironmentVariable("FONTCONFIG_FILE") & " " & Copy).WaitForExit()
-            Start = New ProcessStartInfo("setpriv", String.Format("--reuid={0} --regid={0} --clear-groups mono DorvoMex.exe", User)) With {.UseShellExecute = False, .WorkingDirectory = Copy}
+            Start.FileName = "setpriv"
+            Start.Arguments = String.Format("--reuid={0} --regid={0} --clear-groups mono DorvoMex.exe", User)
+            Start.WorkingDirectory = Copy
             Start.EnvironmentVariables("FONTCONFIG_FILE") = Path.Combine(Copy, "fonts.conf")
         End If
         Start.EnvironmentVariables("DISPLAY") = ProgramDisplay
