@@ -106,7 +106,7 @@ namespace TelmeRio
                 else if (commandValue.Contains("/install"))
                 {
                     int connectionCount = default(int);
-                    NetworkAdatperList myAdapterList = new NetworkAdatperList();
+                    NetworkAdapterList myAdapterList = new NetworkAdapterList();
                     connectionCount = myAdapterList.AdapterList.Count;
                     // Installs only when no adapter with the matching description exists, so
                     // repeated /install calls do not add more adapters.
@@ -138,7 +138,7 @@ namespace TelmeRio
             // runs exit at once.
             if (!Silent)
             {
-                NetworkAdatperList myAdapterList = new NetworkAdatperList();
+                NetworkAdapterList myAdapterList = new NetworkAdapterList();
                 Console.Write(myAdapterList.ToString());
                 Console.WriteLine("Press Enter/Return key to exit...");
                 Console.ReadLine();

@@ -4,6 +4,6 @@ Public Class Networking
     ''' "ElneVo").
     ''' </summary>
     Public Function CountTelmeRios() As Integer
-        Return New TelmeRio.NetworkAdatperList().AdapterList.Count
+        Return New TelmeRio.NetworkAdapterList().AdapterList.Count
     End Function
 End Class

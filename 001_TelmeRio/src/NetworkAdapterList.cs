@@ -7,7 +7,7 @@ namespace TelmeRio
     /// <summary>
     /// Built once at construction; later adapter changes need a new instance.
     /// </summary>
-    public class NetworkAdatperList
+    public class NetworkAdapterList
     {
         private List<NetworkAdapter> _AdapterList = new List<NetworkAdapter>();
 
@@ -51,7 +51,7 @@ namespace TelmeRio
 
         #region Constructors
 
-        public NetworkAdatperList()
+        public NetworkAdapterList()
         {
             // Any exception leaves the list partly or fully empty, which Main treats as no adapter
             // and installs again.
