@@ -23,24 +23,24 @@ namespace TelmeRio
         {
             #region CheckArchitecture
 
-            int ix = 32;
+            int processBits = 32;
 
             try
             {
                 // Pointer size gives the process's bitness, not the OS's: a 32-bit build on 64-bit
                 // Windows reports 32 and uses the 32-bit installer.
-                ix = (System.Runtime.InteropServices.Marshal.SizeOf(typeof(IntPtr)) * 8);
+                processBits = System.Runtime.InteropServices.Marshal.SizeOf(typeof(IntPtr)) * 8;
             }
 
             catch (Exception ex)
             {
-                ix = 32;
+                processBits = 32;
             }
-            if (ix == 32)
+            if (processBits == 32)
             {
                 SystemArchitecture = Driver.SysInfoArchitecture.Win32;
             }
-            else if (ix == 64)
+            else if (processBits == 64)
             {
                 SystemArchitecture = Driver.SysInfoArchitecture.Win64;
             }
@@ -93,7 +93,7 @@ namespace TelmeRio
                     installDriver.Architecture = SystemArchitecture;
                     installDriver.DriverDirectory = DriverDirectory;
 
-                    Console.WriteLine("Attempting to remove all adapters...    (" + ix.ToString() + ")");
+                    Console.WriteLine("Attempting to remove all adapters...    (" + processBits.ToString() + ")");
                     if (installDriver.RemoveAll())
                     {
                         Console.WriteLine("All adapters removed.");
@@ -105,9 +105,8 @@ namespace TelmeRio
                 }
                 else if (commandValue.Contains("/install"))
                 {
-                    int connectionCount = default(int);
                     NetworkAdapterList myAdapterList = new NetworkAdapterList();
-                    connectionCount = myAdapterList.AdapterList.Count;
+                    int connectionCount = myAdapterList.AdapterList.Count;
                     // Installs only when no adapter with the matching description exists, so
                     // repeated /install calls do not add more adapters.
                     if (connectionCount < 1)
@@ -116,7 +115,7 @@ namespace TelmeRio
                         installDriver.Architecture = SystemArchitecture;
                         installDriver.DriverDirectory = DriverDirectory;
 
-                        Console.WriteLine("Attempting to install adapter...    (" + ix.ToString() + ")");
+                        Console.WriteLine("Attempting to install adapter...    (" + processBits.ToString() + ")");
                         if (installDriver.Install())
                         {
                             Console.WriteLine("Adapter Installed.");

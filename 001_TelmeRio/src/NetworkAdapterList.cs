@@ -57,15 +57,15 @@ namespace TelmeRio
             // and installs again.
             try
             {
-                System.Net.NetworkInformation.NetworkInterface[] myNetwOrkArray;
-                myNetwOrkArray = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces();
-                if (myNetwOrkArray != null)
+                System.Net.NetworkInformation.NetworkInterface[] myNetworkArray;
+                myNetworkArray = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces();
+                if (myNetworkArray != null)
                 {
-                    if (myNetwOrkArray.Length < 1)
+                    if (myNetworkArray.Length < 1)
                     {
                         return;
                     }
-                    foreach (System.Net.NetworkInformation.NetworkInterface currentInterface in myNetwOrkArray)
+                    foreach (System.Net.NetworkInformation.NetworkInterface currentInterface in myNetworkArray)
                     {
                         // Matched by description only, unlike the renamer's count that also needs
                         // the renamed name, so unrenamed adapters still block a second install.
@@ -73,10 +73,9 @@ namespace TelmeRio
                         {
                             // The statistics result is not used, and an exception from this call
                             // leaves the adapter in the list.
-                            System.Net.NetworkInformation.IPv4InterfaceStatistics manStats = null;
                             try
                             {
-                                manStats = currentInterface.GetIPv4Statistics();
+                                currentInterface.GetIPv4Statistics();
                             }
                             catch (Exception ex)
                             {

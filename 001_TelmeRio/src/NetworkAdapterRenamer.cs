@@ -16,9 +16,9 @@ namespace TelmeRio
         {
             try
             {
-                System.Net.NetworkInformation.NetworkInterface[] myNetwOrkArray;
-                myNetwOrkArray = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces();
-                if (((myNetwOrkArray == null) || (myNetwOrkArray.Length < 1)))
+                System.Net.NetworkInformation.NetworkInterface[] myNetworkArray;
+                myNetworkArray = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces();
+                if (myNetworkArray == null || myNetworkArray.Length < 1)
                 {
                     return 1;
                 }
@@ -26,7 +26,7 @@ namespace TelmeRio
                 {
                     int returnValue = 0;
 
-                    foreach (System.Net.NetworkInformation.NetworkInterface currentInterface in myNetwOrkArray)
+                    foreach (System.Net.NetworkInformation.NetworkInterface currentInterface in myNetworkArray)
                     {
                         if (currentInterface.Description.Contains("ElneVo")
                             && currentInterface.Name.Contains("QuaneVo"))
@@ -58,14 +58,14 @@ namespace TelmeRio
 
                 if (connectionCount == 0)
                 {
-                    System.Net.NetworkInformation.NetworkInterface[] myNetwOrkArray;
-                    myNetwOrkArray = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces();
-                    if (((myNetwOrkArray != null)))
+                    System.Net.NetworkInformation.NetworkInterface[] myNetworkArray;
+                    myNetworkArray = System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces();
+                    if (myNetworkArray != null)
                     {
                         // i counts every interface, not just matches, so the first matching
                         // adapter at position 3 becomes "QuaneVo Connection 3".
                         int i = 1;
-                        foreach (System.Net.NetworkInformation.NetworkInterface currentInterface in myNetwOrkArray)
+                        foreach (System.Net.NetworkInformation.NetworkInterface currentInterface in myNetworkArray)
                         {
                             if (currentInterface.Description.Contains("ElneVo") && !currentInterface.Name.Contains("QuaneVo Connection"))
                             {
@@ -73,7 +73,7 @@ namespace TelmeRio
                                 object objShellApplication = Microsoft.VisualBasic.Interaction.CreateObject("Shell.Application", "");
                                 // Shell namespace 49 is passed to the shell's Namespace call;
                                 // items are then matched to the interface by display name.
-                                var netConnectionsFolder = NewLateBinding.LateGet(objShellApplication, (Type)null, "Namespace", new object[] { 49L }, null, null, null);
+                                var netConnectionsFolder = NewLateBinding.LateGet(objShellApplication, null, "Namespace", new object[] { 49L }, null, null, null);
 
                                 var collection = NewLateBinding.LateGet(netConnectionsFolder, null, "Items", new object[] { }, null, null, null);
 
@@ -81,9 +81,9 @@ namespace TelmeRio
                                 {
                                     // Case-sensitive comparison of the shell item name with the
                                     // interface name.
-                                    if (Operators.ConditionalCompareObjectEqual(NewLateBinding.LateGet(netConnection, (Type)null, "Name", new object[] { }, null, null, null), currentInterface.Name, false))
+                                    if (Operators.ConditionalCompareObjectEqual(NewLateBinding.LateGet(netConnection, null, "Name", new object[] { }, null, null, null), currentInterface.Name, false))
                                     {
-                                        NewLateBinding.LateSet(netConnection, (Type)null, "Name", new object[] { @"QuaneVo Connection " + Conversions.ToString(i) }, null, null);
+                                        NewLateBinding.LateSet(netConnection, null, "Name", new object[] { @"QuaneVo Connection " + Conversions.ToString(i) }, null, null);
                                     }
                                 }
 
