@@ -8,22 +8,22 @@ Public Class RoutesSettings
     Public Function Delete(domain As String, ip As String, gateway As String) As Boolean
         Try
             If File.Exists("Routes.xml") Then
-                Dim documnt As New XmlDocument
+                Dim document As New XmlDocument
                 Dim xmlRoutes As XmlNodeList
                 Dim routes As XmlNode
                 Dim routeAttributesTemp As XmlNode
                 Dim xPath As String
 
-                documnt.LoadXml(File.ReadAllText("Routes.xml"))
-                routes = documnt.SelectSingleNode("routes")
+                document.LoadXml(File.ReadAllText("Routes.xml"))
+                routes = document.SelectSingleNode("routes")
                 xPath = String.Format("descendant::route[@domain='{0}' and @ip='{1}' and @gateway='{2}']",
                                       domain.ToString, ip.ToString, gateway.ToString)
-                xmlRoutes = documnt.SelectNodes(xPath)
+                xmlRoutes = document.SelectNodes(xPath)
                 For Each routeAttributesTemp In xmlRoutes
                     routes.RemoveChild(routeAttributesTemp)
 
                 Next
-                documnt.Save("Routes.xml")
+                document.Save("Routes.xml")
                 Return True
             Else
                 Return False
@@ -37,17 +37,17 @@ Public Class RoutesSettings
                          activeOnStartup As Boolean, deactivateOnExit As Boolean) As Boolean
         Try
             If File.Exists("Routes.xml") Then
-                Dim documnt As New XmlDocument
+                Dim document As New XmlDocument
                 Dim xmlRoutes As XmlNodeList
                 Dim routes As XmlNode
                 Dim routeAttributesTemp As XmlNode
                 Dim xPath As String
 
-                documnt.LoadXml(File.ReadAllText("Routes.xml"))
-                routes = documnt.SelectSingleNode("routes")
+                document.LoadXml(File.ReadAllText("Routes.xml"))
+                routes = document.SelectSingleNode("routes")
                 xPath = String.Format("descendant::route[@domain='{0}' and @ip='{1}' and @gateway='{2}']",
                                       domain.ToString, ip.ToString, gateway.ToString)
-                xmlRoutes = documnt.SelectNodes(xPath)
+                xmlRoutes = document.SelectNodes(xPath)
                 For Each routeAttributesTemp In xmlRoutes
                     routeAttributesTemp.Attributes("domain").Value = domain
                     routeAttributesTemp.Attributes("ip").Value = ip
@@ -57,7 +57,7 @@ Public Class RoutesSettings
                     routeAttributesTemp.Attributes("deactivateOnExit").Value = deactivateOnExit
 
                 Next
-                documnt.Save("Routes.xml")
+                document.Save("Routes.xml")
                 Return True
             Else
                 Return False
@@ -71,25 +71,25 @@ Public Class RoutesSettings
                          activeOnStartup As Boolean, deactivateOnExit As Boolean) As Boolean
         Try
             If File.Exists("Routes.xml") Then
-                Dim documnt As New XmlDocument
+                Dim document As New XmlDocument
                 Dim routes As XmlNode
                 Dim newElement As XmlNode
                 Dim domainAttribute, ipAttribute, gatewayAttribute, netmaskAttribute, exitAttribute, startupAttribute As XmlAttribute
 
-                documnt.LoadXml(File.ReadAllText("Routes.xml"))
-                routes = documnt.SelectSingleNode("routes")
-                newElement = documnt.CreateNode(XmlNodeType.Element, "route", Nothing)
-                domainAttribute = documnt.CreateAttribute("domain")
+                document.LoadXml(File.ReadAllText("Routes.xml"))
+                routes = document.SelectSingleNode("routes")
+                newElement = document.CreateNode(XmlNodeType.Element, "route", Nothing)
+                domainAttribute = document.CreateAttribute("domain")
                 domainAttribute.Value = domain.ToString
-                ipAttribute = documnt.CreateAttribute("ip")
+                ipAttribute = document.CreateAttribute("ip")
                 ipAttribute.Value = ip.ToString
-                gatewayAttribute = documnt.CreateAttribute("gateway")
+                gatewayAttribute = document.CreateAttribute("gateway")
                 gatewayAttribute.Value = gateway.ToString
-                netmaskAttribute = documnt.CreateAttribute("netmask")
+                netmaskAttribute = document.CreateAttribute("netmask")
                 netmaskAttribute.Value = netmask.ToString
-                startupAttribute = documnt.CreateAttribute("activeOnStartup")
+                startupAttribute = document.CreateAttribute("activeOnStartup")
                 startupAttribute.Value = activeOnStartup.ToString
-                exitAttribute = documnt.CreateAttribute("deactivateOnExit")
+                exitAttribute = document.CreateAttribute("deactivateOnExit")
                 exitAttribute.Value = deactivateOnExit.ToString
                 newElement.Attributes.Append(domainAttribute)
                 newElement.Attributes.Append(ipAttribute)
@@ -99,7 +99,7 @@ Public Class RoutesSettings
                 newElement.Attributes.Append(exitAttribute)
                 routes.AppendChild(newElement)
 
-                documnt.Save("Routes.xml")
+                document.Save("Routes.xml")
                 Return True
             Else
                 Return False
@@ -119,19 +119,19 @@ Public Class RoutesSettings
         action = String.Format("add {0} mask {1} {2}",
                                ip.ToString, netmask.ToString, gateway.ToString)
 
-        Dim pruning As New Process
-        pruning.StartInfo.Verb = "runas"
-        pruning.StartInfo.CreateNoWindow = True
-        pruning.StartInfo.Arguments = action
-        pruning.StartInfo.FileName = "route.exe"
-        pruning.StartInfo.RedirectStandardOutput = True
-        pruning.StartInfo.UseShellExecute = False
-        pruning.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-        pruning.Start()
+        Dim routeProcess As New Process
+        routeProcess.StartInfo.Verb = "runas"
+        routeProcess.StartInfo.CreateNoWindow = True
+        routeProcess.StartInfo.Arguments = action
+        routeProcess.StartInfo.FileName = "route.exe"
+        routeProcess.StartInfo.RedirectStandardOutput = True
+        routeProcess.StartInfo.UseShellExecute = False
+        routeProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        routeProcess.Start()
 
-        pruning.WaitForExit()
-        output = pruning.StandardOutput.ReadToEnd
-        pruning.Close()
+        routeProcess.WaitForExit()
+        output = routeProcess.StandardOutput.ReadToEnd
+        routeProcess.Close()
         If output.Contains("OK!") Then
             Return True
         ElseIf output.Contains("The object already exists") Then
@@ -155,19 +155,19 @@ Public Class RoutesSettings
         action = String.Format("-p delete {0} mask {1}",
                             ip.ToString, netmask.ToString)
 
-        Dim pruning As New Process
-        pruning.StartInfo.Verb = "runas"
-        pruning.StartInfo.CreateNoWindow = True
-        pruning.StartInfo.Arguments = action
-        pruning.StartInfo.FileName = "route.exe"
-        pruning.StartInfo.RedirectStandardOutput = True
-        pruning.StartInfo.UseShellExecute = False
-        pruning.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-        pruning.Start()
+        Dim routeProcess As New Process
+        routeProcess.StartInfo.Verb = "runas"
+        routeProcess.StartInfo.CreateNoWindow = True
+        routeProcess.StartInfo.Arguments = action
+        routeProcess.StartInfo.FileName = "route.exe"
+        routeProcess.StartInfo.RedirectStandardOutput = True
+        routeProcess.StartInfo.UseShellExecute = False
+        routeProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        routeProcess.Start()
 
-        pruning.WaitForExit()
-        output = pruning.StandardOutput.ReadToEnd
-        pruning.Close()
+        routeProcess.WaitForExit()
+        output = routeProcess.StandardOutput.ReadToEnd
+        routeProcess.Close()
         If output.Contains("OK!") Then
             Return True
         ElseIf output.Contains("Element not found") Then
@@ -279,12 +279,12 @@ Public Class RoutesSettingsList
     Public Sub Load()
         Try
             If File.Exists("Routes.xml") Then
-                Dim documnt As New XmlDocument
+                Dim document As New XmlDocument
                 Dim routeItems As XmlNode
                 Dim routeItem As RoutesSettingsItem
 
-                documnt.LoadXml(File.ReadAllText("Routes.xml"))
-                For Each routeItems In documnt.SelectNodes("routes/route")
+                document.LoadXml(File.ReadAllText("Routes.xml"))
+                For Each routeItems In document.SelectNodes("routes/route")
                     Try
                         routeItem = New RoutesSettingsItem(routeItems.Attributes("domain").InnerText, _
                                                            routeItems.Attributes("gateway").InnerText, _

@@ -429,16 +429,16 @@ Public Class User
                 response = response.Replace(vbCr, "")
                 response = response.Replace(vbLf, "")
                 If response.Contains("False") = False Then
-                    Dim UserInformationArrar() As String = response.Split("|"c)
-                    If UserInformationArrar.Length > 0 Then
+                    Dim UserInformationArray() As String = response.Split("|"c)
+                    If UserInformationArray.Length > 0 Then
                         ' We have user information. Get it.
 
-                        _expirydays = UserInformationArrar(0).ToString
-                        _lastpayment = UserInformationArrar(1).ToString
-                        _plan = UserInformationArrar(2).ToString
+                        _expirydays = UserInformationArray(0).ToString
+                        _lastpayment = UserInformationArray(1).ToString
+                        _plan = UserInformationArray(2).ToString
                         Return True
                     Else
-                        UserInformationArrar = Nothing
+                        UserInformationArray = Nothing
                         Return False
                     End If
                 Else

@@ -13,16 +13,16 @@ Public Class WindowsRouteTableList
         Try
             Dim searcher As New ManagementObjectSearcher("root\CIMV2", _
             "SELECT * FROM Win32_IP4RouteTable")
-            For Each machine As ManagementObject In searcher.Get
+            For Each routeEntry As ManagementObject In searcher.Get
                 Dim data As New WindowsRouteTableItem
-                data.Caption = machine.Item("Caption").ToString
-                data.Description = machine.Item("Description").ToString
-                data.Destination = machine.Item("Destination").ToString
-                data.Information = machine.Item("Information").ToString
-                data.Gateway = machine.Item("NextHop").ToString
-                data.InterfaceIndex = machine.Item("InterfaceIndex").ToString
-                data.Mask = machine.Item("Mask").ToString
-                data.Metric1 = machine.Item("Metric1").ToString
+                data.Caption = routeEntry.Item("Caption").ToString
+                data.Description = routeEntry.Item("Description").ToString
+                data.Destination = routeEntry.Item("Destination").ToString
+                data.Information = routeEntry.Item("Information").ToString
+                data.Gateway = routeEntry.Item("NextHop").ToString
+                data.InterfaceIndex = routeEntry.Item("InterfaceIndex").ToString
+                data.Mask = routeEntry.Item("Mask").ToString
+                data.Metric1 = routeEntry.Item("Metric1").ToString
                 If data.Caption <> "255.255.255.255" AndAlso data.Caption <> "0.0.0.0" Then
                     Me.Add(data)
                 End If

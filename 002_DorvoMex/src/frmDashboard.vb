@@ -141,7 +141,7 @@ Public Class frmDashboard
 
 #Region "Form Methods"
 
-    Public Sub GracefullExit()
+    Public Sub GracefulExit()
         Try
             RaiseEvent Disconnect()
         Catch ex As Exception
@@ -566,20 +566,20 @@ Public Class frmDashboard
 
             ' Indexes the adapter snapshot taken in InitializeNetworkInterface. GetIPv4Statistics
             ' still returns current figures for it.
-            Dim NIndex As NetworkInterface = NetworkInterfaceArray(NInterfaceIndex)
+            Dim MonitoredInterface As NetworkInterface = NetworkInterfaceArray(NInterfaceIndex)
 
-            Dim nptStats As IPv4InterfaceStatistics = NIndex.GetIPv4Statistics
+            Dim InterfaceStats As IPv4InterfaceStatistics = MonitoredInterface.GetIPv4Statistics
             ' Counters are cumulative, so speed is the difference between ticks divided by 1024.
             ' With the 1000 ms interval this is KB/s. For example, 5,242,880 to 5,345,280 received
             ' is 102,400 bytes, shown as 100 KB/s.
-            Dim SentBytes As Long = CLng((nptStats.BytesSent - BytesSent) / 1024)
-            Dim RecievedBytes As Long = CLng((nptStats.BytesReceived - BytesReceived) / 1024)
+            Dim SentBytes As Long = CLng((InterfaceStats.BytesSent - BytesSent) / 1024)
+            Dim ReceivedBytes As Long = CLng((InterfaceStats.BytesReceived - BytesReceived) / 1024)
             ' StopNetworkMonitor zeroes these counters, so the first tick after a restart shows
             ' the whole cumulative count.
-            BytesReceived = nptStats.BytesReceived
-            BytesSent = nptStats.BytesSent
+            BytesReceived = InterfaceStats.BytesReceived
+            BytesSent = InterfaceStats.BytesSent
 
-            lblSpeed.Text = RecievedBytes.ToString & " KB/s"
+            lblSpeed.Text = ReceivedBytes.ToString & " KB/s"
 
         Catch ex As Exception
 
@@ -1023,7 +1023,7 @@ Public Class frmDashboard
 
     Private Sub btnWindowExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWindowExit.Click
         Try
-            GracefullExit()
+            GracefulExit()
             Application.Exit()
         Catch ex As Exception
             Application.Exit()
@@ -1032,7 +1032,7 @@ Public Class frmDashboard
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Try
-            GracefullExit()
+            GracefulExit()
             Application.Exit()
         Catch ex As Exception
             Application.Exit()

@@ -12,13 +12,13 @@ Public Class frmRoutes
         End Set
     End Property
 
-    Private _WindowRouteTableLoaded As Boolean = False
-    Private Property WindowRouteTableLoaded() As Boolean
+    Private _WindowsRouteTableLoaded As Boolean = False
+    Private Property WindowsRouteTableLoaded() As Boolean
         Get
-            Return _WindowRouteTableLoaded
+            Return _WindowsRouteTableLoaded
         End Get
         Set(ByVal value As Boolean)
-            _WindowRouteTableLoaded = value
+            _WindowsRouteTableLoaded = value
         End Set
     End Property
 
@@ -171,13 +171,13 @@ Public Class frmRoutes
             Dim routeTable As New WindowsRouteTableList
             routeTable.LoadAll()
             Me.WindowsRouteTable = routeTable
-            Me.WindowRouteTableLoaded = True
+            Me.WindowsRouteTableLoaded = True
         Catch ex As Exception
-            Me.WindowRouteTableLoaded = False
+            Me.WindowsRouteTableLoaded = False
         End Try
         ' Settings are loaded only when the route table loaded, because each entry's active state
         ' is computed against that table.
-        If Me.WindowRouteTableLoaded Then
+        If Me.WindowsRouteTableLoaded Then
             Dim settingsList As New RoutesSettingsList
             settingsList.Load()
             Me.RoutesSettingsList = settingsList
@@ -192,7 +192,7 @@ Public Class frmRoutes
 
         ' Without a loaded route table the list stays empty rather than showing an active state
         ' that could not be checked.
-        If Me.WindowRouteTableLoaded AndAlso Me.RoutesSettingsList.Count > 0 Then
+        If Me.WindowsRouteTableLoaded AndAlso Me.RoutesSettingsList.Count > 0 Then
 
             lstRoutes.Items.Clear()
             For Each l As RoutesSettingsItem In Me.RoutesSettingsList

@@ -27,13 +27,13 @@ Public Class frmSettings
             Else
                 lstConnections.Items.Clear()
 
-                Dim DecryptedUsername As String = Crypto.EncryptToUrl(Crypto.Decrypt(My.Settings.Username).ToString)
-                Dim DecryptedPassword As String = Crypto.EncryptToUrl(Crypto.Decrypt(My.Settings.Password).ToString)
+                Dim EncodedUsername As String = Crypto.EncryptToUrl(Crypto.Decrypt(My.Settings.Username).ToString)
+                Dim EncodedPassword As String = Crypto.EncryptToUrl(Crypto.Decrypt(My.Settings.Password).ToString)
 
                 'Get server list from API
                 Dim s As String
                 Using client = New Net.WebClient()
-                    s = client.DownloadString(AppSettings.APILocationUrl & "serverList.php?938c8374=" & DecryptedUsername & "&938x2387=" & DecryptedPassword & "&key=" & AppSettings.APIKey)
+                    s = client.DownloadString(AppSettings.APILocationUrl & "serverList.php?938c8374=" & EncodedUsername & "&938x2387=" & EncodedPassword & "&key=" & AppSettings.APIKey)
                 End Using
                 s = Trim(Replace(s, vbLf, ""))
                 Dim ServerLine As String() = s.Split("<"c)

@@ -10,7 +10,7 @@ Imports Ionic.Zip
 Public Class frmSetupWizard
     Private Const WM_NCLBUTTONDOWN As Integer = &HA1
     Private Const HTCAPTION As Integer = 2
-    'Movign the form...
+    'Moving the form...
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         ' The banner must release mouse capture first. Otherwise the caption message below does
         ' not start a window drag.
@@ -42,9 +42,9 @@ Public Class frmSetupWizard
     Public Sub RunChecks()
         'Internet and VPN Connection Checks
         Dim objNetworking As New Networking
-        Dim QuaneVoAccesible As Boolean
-        QuaneVoAccesible = True
-        If QuaneVoAccesible = True Then
+        Dim QuaneVoAccessible As Boolean
+        QuaneVoAccessible = True
+        If QuaneVoAccessible = True Then
             picInternetConnection.Image = My.Resources.wizard_tick
             lblInternetConnection.Text = "Internet Connection is active"
             picVPNAccessible.Image = My.Resources.wizard_tick
@@ -275,10 +275,10 @@ Public Class frmSetupWizard
     End Sub
     Private Sub DeleteConfigDirectory()
         Try
-            Dim STRr As String()
-            STRr = Directory.GetFiles(LocalConfigDirectory)
-            For Each STR As String In STRr
-                File.Delete(STR)
+            Dim ConfigFiles As String()
+            ConfigFiles = Directory.GetFiles(LocalConfigDirectory)
+            For Each ConfigFile As String In ConfigFiles
+                File.Delete(ConfigFile)
             Next
 
         Catch ex As Exception
