@@ -35,8 +35,8 @@ Public Class Update
             WebVersion = "False"
             Return False
         End Try
-        WebVersion = WebVersion.Replace(Chr(13), "")
-        WebVersion = WebVersion.Replace(Chr(10), "")
+        WebVersion = WebVersion.Replace(vbCr, "")
+        WebVersion = WebVersion.Replace(vbLf, "")
         WebVersion = Trim(WebVersion.Replace(" ", ""))
         Try
             Dim VersionCompare As Version = New Version(WebVersion)

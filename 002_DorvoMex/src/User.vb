@@ -320,8 +320,7 @@ Public Class User
             If IsNumeric(_expirydays) Then
                 Dim expirydate As Date
                 expirydate = Date.Now.AddDays(_expirydays)
-                Dim formattedstring As String = _expirydays & " days (" & expirydate.ToShortDateString & ")"
-                Return formattedstring
+                Return _expirydays & " days (" & expirydate.ToShortDateString & ")"
             Else
                 Return _expirydays & " days"
             End If

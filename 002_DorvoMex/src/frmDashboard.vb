@@ -259,7 +259,6 @@ Public Class frmDashboard
     End Sub
 
     Private Sub LogMessage(ByVal txt As String)
-        Dim [date] As String = Nothing
         Dim m As Match = regexConnectedRemoteIP.Match(txt)
         If (m.Success) Then
             ExternalIP = m.Groups(1).Value
@@ -269,8 +268,6 @@ Public Class frmDashboard
             ' Group 1 is the address only; the netmask in group 2 is dropped.
             InternalIP = m.Groups(1).Value
         End If
-
-        [date] = Date.Now.ToString("ddd MMM dd HH:mm:ss yyyy")
 
         ' Stripping CR and LF drops lines that were blank apart from their line ending.
         txt = txt.Trim(vbCr, vbLf)
@@ -740,7 +737,7 @@ Public Class frmDashboard
             Result = wc.DownloadString(AppSettings.APILocationUrl & "serverList.php?938c8374=" & EncodedUsername & "&938x2387=" & EncodedPassword & "&key=" & AppSettings.APIKey)
             ' After newlines are removed, records are separated by <br/>. Splitting on "<" and
             ' stripping "br/>" leaves one record per entry, in the form name|address|port|type.
-            Result = Trim(Replace(Result, Chr(10), ""))
+            Result = Trim(Replace(Result, vbLf, ""))
             Dim configliststring() As String = Result.Split("<"c)
             Dim configlistcounter As Integer = 0
             Dim configlistdefault As Integer = 0

@@ -147,7 +147,7 @@ Public Class frmRoutes
             Dim item As RoutesSettingsItem = CType(lstRoutes.SelectedItems(0), RoutesSettingsItem)
             ' This flips the startup flag. Every other field is passed back unchanged so Edit
             ' rewrites the entry with only this flag altered.
-            Dim activeOnStartup As Boolean = CType(IIf(item.ActiveOnStartup, False, True), Boolean)
+            Dim activeOnStartup As Boolean = Not item.ActiveOnStartup
             Me.RoutesSettings.Edit(item.DomainName, item.IpAddress, item.GatewayAddress, item.NetmaskAddress, activeOnStartup, item.DeactivateOnExit)
             Me.RefreshRoutes()
         End If
@@ -156,7 +156,7 @@ Public Class frmRoutes
     Private Sub ToggleExitDeactivationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToggleExitDeactivationToolStripMenuItem.Click
         If lstRoutes.SelectedItems.Count > 0 Then
             Dim item As RoutesSettingsItem = CType(lstRoutes.SelectedItems(0), RoutesSettingsItem)
-            Dim deactivationOnExit As Boolean = CType(IIf(item.DeactivateOnExit, False, True), Boolean)
+            Dim deactivationOnExit As Boolean = Not item.DeactivateOnExit
             Me.RoutesSettings.Edit(item.DomainName, item.IpAddress, item.GatewayAddress, item.NetmaskAddress, item.ActiveOnStartup, deactivationOnExit)
             Me.RefreshRoutes()
         End If

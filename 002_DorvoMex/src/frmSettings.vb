@@ -84,9 +84,9 @@ Public Class frmSettings
     End Sub
 
     Private Sub frmSettings_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
             SaveAndClose()
-        ElseIf e.KeyChar = ChrW(27) Then
+        ElseIf e.KeyChar = ChrW(Keys.Escape) Then
             SaveAndClose()
         End If
     End Sub
@@ -96,7 +96,7 @@ Public Class frmSettings
         lblVersion.Text = "v" & My.Application.Info.Version.ToString
         Dim userSettings As New Settings
         If Not userSettings.DefaultCountry Is Nothing AndAlso userSettings.DefaultCountry.Length > 2 Then
-            If lstConnections.FindString(userSettings.DefaultCountry).ToString >= 0 Then
+            If lstConnections.FindString(userSettings.DefaultCountry) >= 0 Then
             Else
                 lstConnections.Items.Add(userSettings.DefaultCountry)
             End If
@@ -157,7 +157,6 @@ Public Class frmSettings
         Catch Ex As Exception
             Dim ErrMessage As New frmErrorMessage
             ErrMessage.ShowDialog("Error", "This application must be run 'As Administrator'.", "We couldn't save your settings. Please ensure you are running this application 'As Administrator'.", False, False)
-            Dim result As DialogResult = ErrMessage.DialogResult
         End Try
         Me.Close()
     End Sub

@@ -152,7 +152,7 @@ Public Class frmSetupWizard
                         lblDownloadStatus.Text = "Extracting..."
 
                         Using zip As ZipFile = ZipFile.Read(DownloadDest)
-                            ExtractArchiveInto(zip, CStr(LocalConfigDirectory))
+                            ExtractArchiveInto(zip, LocalConfigDirectory)
                         End Using
 
                         ' The key is expected as "<username>.key" in the config directory. The
@@ -309,7 +309,7 @@ Public Class frmSetupWizard
 
         ' Before setup is complete, closing the wizard ends the whole application. After that,
         ' only this form closes.
-        If Settings.Setup = False Or Settings.Setup = False Then
+        If Settings.Setup = False Then
 
             Close()
             Application.Exit()
